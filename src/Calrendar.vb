@@ -19,7 +19,7 @@ Public Class Calrendar
         Dim file As String
         files = IO.Directory.GetFiles(programPath & "\calendars", "*.xml", IO.SearchOption.TopDirectoryOnly)
         For Each file In files
-            file = file.Substring(file.LastIndexOf("\") + 1)
+            file = IO.Path.GetFileName(file)
             InputSelect.Items.Add(file)
         Next
         ' Setting index 0 throws when the folder holds no matching file, so at least one calendar
@@ -29,7 +29,7 @@ Public Class Calrendar
         LayoutSelect.Items.Clear()
         files = IO.Directory.GetFiles(programPath & "\layouts", "*.xslt", IO.SearchOption.TopDirectoryOnly)
         For Each file In files
-            file = file.Substring(file.LastIndexOf("\") + 1)
+            file = IO.Path.GetFileName(file)
             LayoutSelect.Items.Add(file)
         Next
         LayoutSelect.SelectedIndex = 0
@@ -182,17 +182,17 @@ Public Class Calrendar
                 inputPath = outputPath
                 outputPath = OutputSelect.Text
                 ' The .fo is written beside the chosen output with its extension swapped, so
-                ' "C:\cal\wall.pdf" gives "C:\cal\wall.fo". A name without a backslash gives a
-                ' bare "wall.fo" relative to the current directory. When the output type is fo,
-                ' this is the final file.
-                outputPath = outputPath.Substring(0, outputPath.LastIndexOf("\") + 1) + Basename(outputPath) + ".fo"
+                ' "C:\cal\wall.pdf" gives "C:\cal\wall.fo" and "/cal/wall.pdf" gives "/cal/wall.fo".
+                ' A name without a folder gives a bare "wall.fo" relative to the current directory.
+                ' When the output type is fo, this is the final file.
+                outputPath = outputPath.Substring(0, outputPath.LastIndexOfAny("\/".ToCharArray()) + 1) + Basename(outputPath) + ".fo"
                 CreateLayout(inputPath, outputPath)
 
                 RenderProgress.PerformStep()
                 outputExt = OutputTypeSelect.SelectedItem.ToString()
                 If outputExt = "pdf" Then
                     inputPath = outputPath
-                    outputPath = outputPath.Substring(0, outputPath.LastIndexOf("\") + 1) + Basename(outputPath) + ".pdf"
+                    outputPath = outputPath.Substring(0, outputPath.LastIndexOfAny("\/".ToCharArray()) + 1) + Basename(outputPath) + ".pdf"
                     CreatePDF(inputPath, outputPath)
                 End If
 
@@ -435,15 +435,17 @@ Public Class Calrendar
     End Sub
 
     ''' <summary>
-    ''' Strips the folder and the last extension, so "C:\a\b.xml" gives "b". If the substring call
-    ''' fails, for example when there is no dot, the string is returned unchanged.
+    ''' Strips the folder (after "\" or "/") and the last extension, so "C:\a\b.xml" and "/a/b.xml"
+    ''' give "b". If the substring call fails, for example when there is no dot, the string is
+    ''' returned unchanged.
     ''' </summary>
     Private Function Basename(ByVal filename As String)
         Dim baseFileName As String
         baseFileName = filename
         Try
-            If baseFileName.IndexOf("\") >= 0 Then
-                baseFileName = baseFileName.Substring(baseFileName.LastIndexOf("\") + 1, baseFileName.LastIndexOf(".") - baseFileName.LastIndexOf("\") - 1)
+            Dim folderEnd As Integer = baseFileName.LastIndexOfAny("\/".ToCharArray())
+            If folderEnd >= 0 Then
+                baseFileName = baseFileName.Substring(folderEnd + 1, baseFileName.LastIndexOf(".") - folderEnd - 1)
             Else
                 baseFileName = baseFileName.Substring(0, baseFileName.LastIndexOf("."))
             End If
@@ -466,7 +468,7 @@ Public Class Calrendar
         layoutName = LayoutSelect.SelectedItem.ToString()
         Try
             Dim previewImage As Image
-            previewImage = Image.FromFile(programPath + "\layouts\" + Basename(layoutName) + ".jpg")
+            previewImage = Image.FromFile(IO.Path.Combine(programPath, "layouts", Basename(layoutName) + ".jpg"))
             ' A layout without a matching .jpg is ignored silently and the previous preview stays.
             PreviewBox.Image = previewImage.GetThumbnailImage(PreviewBox.Width, PreviewBox.Height, Nothing, IntPtr.Zero)
         Catch
