@@ -15,10 +15,9 @@ Public Class CalendarTests
             CType(FormTests.Member(form, "GMTSelect"), NumericUpDown).Value = gmt
             CType(FormTests.Member(form, "WeekTypeSelect"), ComboBox).SelectedItem = weekNumbering
             CType(FormTests.Member(form, "StartingDaySelect"), NumericUpDown).Value = startingWeekday
-            Dim programPath As String = GetType(Global.Calrendar.Calrendar).GetField("programPath", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form)
             Dim yearPath = IO.Path.GetTempPath() + "CalrendarTest" + year.ToString() + ".xml"
             Dim eventsPath = IO.Path.GetTempPath() + "CalrendarTest" + year.ToString() + "Event.xml"
-            FormTests.Invoke(form, "CreateYear", programPath & "\calendars\Sweden.xml", yearPath)
+            FormTests.Invoke(form, "CreateYear", FormTests.ProgramPath & "\calendars\Sweden.xml", yearPath)
             FormTests.Invoke(form, "CreateEvents", yearPath, eventsPath)
             Dim document As New XmlDocument()
             document.Load(eventsPath)

@@ -6,6 +6,9 @@ Imports Xunit
 
 Public Class FormTests
 
+    ''' <summary>The build output with the program's folders: under the test host, Application.StartupPath is the host's.</summary>
+    Public Shared ReadOnly ProgramPath As String = IO.Path.GetDirectoryName(New Uri(GetType(Global.Calrendar.Calrendar).Assembly.CodeBase).LocalPath)
+
     Public Shared Function Member(form As Object, name As String) As Object
         Return GetType(Global.Calrendar.Calrendar).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)
     End Function
@@ -16,7 +19,7 @@ Public Class FormTests
 
     Public Shared Function OpenForm() As Global.Calrendar.Calrendar
         Dim form As New Global.Calrendar.Calrendar()
-        GetType(Global.Calrendar.Calrendar).GetField("programPath", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, IO.Path.GetDirectoryName(New Uri(GetType(Global.Calrendar.Calrendar).Assembly.CodeBase).LocalPath))
+        GetType(Global.Calrendar.Calrendar).GetField("programPath", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, ProgramPath)
         form.Show()
         Application.DoEvents()
         Return form

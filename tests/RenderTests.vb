@@ -47,7 +47,7 @@ Public Class RenderTests
     Public Sub BrowseFillsImagePathAndSize()
         Dim form = FormTests.OpenForm()
         Try
-            Dim preview = IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(Global.Calrendar.Calrendar).Assembly.CodeBase).LocalPath), "layouts", "Wall.jpg")
+            Dim preview = IO.Path.Combine(FormTests.ProgramPath, "layouts", "Wall.jpg")
             ' Mono's file dialog: its file name box and its Open button.
             Dim dialog = FormTests.Member(form, "OpenImageDialog")
             Click(form, "Button3_Click",
