@@ -11,9 +11,8 @@
 	<xsl:variable name="b" select="floor($year div 100)"/>
 	<xsl:variable name="h" select="(19 * $a + $b - floor($b div 4) - floor(($b - floor(($b + 8) div 25) + 1) div 3) + 15) mod 30"/>
 	<xsl:variable name="l" select="(32 + 2 * ($b mod 4) + 2 * floor(($year mod 100) div 4) - $h - $year mod 4) mod 7"/>
-	<xsl:variable name="easterMonth" select="floor(($h + $l - 7 * floor(($a + 11 * $h + 22 * $l) div 451) + 114) div 31)"/>
-	<xsl:variable name="easterDay" select="($h + $l - 7 * floor(($a + 11 * $h + 22 * $l) div 451) + 114) mod 31 + 1"/>
-	<xsl:variable name="easter" select="key('date', concat($easterMonth, '-', $easterDay))/@ordinal"/>
+	<xsl:variable name="n" select="$h + $l - 7 * floor(($a + 11 * $h + 22 * $l) div 451) + 114"/>
+	<xsl:variable name="easter" select="key('date', concat(floor($n div 31), '-', $n mod 31 + 1))/@ordinal"/>
 
 	<xsl:template match="@*|node()">
 		<xsl:copy><xsl:apply-templates select="@*|node()"/></xsl:copy>

@@ -83,6 +83,9 @@
 	</xsl:variable>
 	<xsl:variable name="phases" select="msxsl:node-set($phasesRtf)/phase"/>
 
+	<xsl:variable name="previousFirstDay">
+		<xsl:call-template name="jdn"><xsl:with-param name="y" select="$year - 1"/><xsl:with-param name="m" select="1"/></xsl:call-template>
+	</xsl:variable>
 	<xsl:variable name="firstDay">
 		<xsl:call-template name="jdn"><xsl:with-param name="y" select="$year"/><xsl:with-param name="m" select="1"/></xsl:call-template>
 	</xsl:variable>
@@ -112,15 +115,14 @@
 		</year>
 	</xsl:template>
 
-	<!-- Julian day number of day d of month m in year y (Gregorian). -->
+	<!-- Julian day number of the first day of month m in year y (Gregorian). -->
 	<xsl:template name="jdn">
 		<xsl:param name="y"/>
 		<xsl:param name="m"/>
-		<xsl:param name="d" select="1"/>
 		<xsl:variable name="a" select="floor((14 - $m) div 12)"/>
 		<xsl:variable name="yy" select="$y + 4800 - $a"/>
 		<xsl:variable name="mm" select="$m + 12 * $a - 3"/>
-		<xsl:value-of select="$d + floor((153 * $mm + 2) div 5) + 365 * $yy + floor($yy div 4) - floor($yy div 100) + floor($yy div 400) - 32045"/>
+		<xsl:value-of select="1 + floor((153 * $mm + 2) div 5) + 365 * $yy + floor($yy div 4) - floor($yy div 100) + floor($yy div 400) - 32045"/>
 	</xsl:template>
 
 	<!-- The month's week rows from the one that starts on rowStart. -->
@@ -170,9 +172,7 @@
 		<xsl:variable name="day" select="$rowStart + ($reference - $startingWeekday + 7) mod 7"/>
 		<xsl:variable name="yearStart">
 			<xsl:choose>
-				<xsl:when test="$day &lt; $firstDay">
-					<xsl:call-template name="jdn"><xsl:with-param name="y" select="$year - 1"/><xsl:with-param name="m" select="1"/></xsl:call-template>
-				</xsl:when>
+				<xsl:when test="$day &lt; $firstDay"><xsl:value-of select="$previousFirstDay"/></xsl:when>
 				<xsl:when test="$day &gt;= $nextFirstDay"><xsl:value-of select="$nextFirstDay"/></xsl:when>
 				<xsl:otherwise><xsl:value-of select="$firstDay"/></xsl:otherwise>
 			</xsl:choose>
