@@ -93,9 +93,14 @@ Public Class RenderTests
         Dim folderPath = Folder()
         Dim form = OutputForm(IO.Path.Combine(folderPath, "wall.pdf"), "pdf")
         Try
+            ' A portrait image ratio still keeps each month on its own page.
+            CType(FormTests.Member(form, "ImageWidthSelect"), TextBox).Text = "600"
+            CType(FormTests.Member(form, "ImageHeightSelect"), TextBox).Text = "900"
             Assert.Equal("Success", Click(form, "RenderButton_Click"))
             Assert.Equal({IO.Path.Combine(folderPath, "wall.pdf")}, IO.Directory.GetFiles(folderPath))
-            Assert.StartsWith("%PDF", IO.File.ReadAllText(IO.Path.Combine(folderPath, "wall.pdf")))
+            Dim pdf = IO.File.ReadAllText(IO.Path.Combine(folderPath, "wall.pdf"))
+            Assert.StartsWith("%PDF", pdf)
+            Assert.Equal(13, Text.RegularExpressions.Regex.Matches(pdf, "/Type /Page[^s]").Count)
         Finally
             form.Close()
         End Try

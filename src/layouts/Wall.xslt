@@ -1,6 +1,6 @@
 <?xml version="1.0" encoding="utf-8"?>
 <!-- The Wall layout: the events document (from CreateEvents.xslt) as XSL-FO, a page a month with
-     the month's image across the page above its name, the weekday names and the week rows, then a
+     the month's image above its name, the weekday names and the week rows, then a
      closing page with the calendar information. All sizes are numbers in unit. -->
 <xsl:stylesheet version="1.0" xmlns:xsl="http://www.w3.org/1999/XSL/Transform"
 	xmlns:fo="http://www.w3.org/1999/XSL/Format">
@@ -22,9 +22,20 @@
 	<xsl:param name="moonPhaseImages" select="/.."/>
 
 	<xsl:variable name="textWidth" select="$width - $leftMargin - $rightMargin"/>
-	<xsl:variable name="imageHeight" select="$textWidth * $imageRatioHeight div $imageRatioWidth"/>
+	<!-- The image keeps the set ratio across the text width, but takes at most three fifths of the body
+	     height, narrower then and centred, so that the rest of the month stays on its page. -->
+	<xsl:variable name="bodyHeight" select="$height - $topMargin - $bottomMargin"/>
+	<xsl:variable name="imageWidth">
+		<xsl:choose>
+			<xsl:when test="$textWidth * $imageRatioHeight div $imageRatioWidth > 3 * $bodyHeight div 5">
+				<xsl:value-of select="3 * $bodyHeight div 5 * $imageRatioWidth div $imageRatioHeight"/>
+			</xsl:when>
+			<xsl:otherwise><xsl:value-of select="$textWidth"/></xsl:otherwise>
+		</xsl:choose>
+	</xsl:variable>
+	<xsl:variable name="imageHeight" select="$imageWidth * $imageRatioHeight div $imageRatioWidth"/>
 	<!-- What is left below the image, the month name and the weekday names, for the week rows. -->
-	<xsl:variable name="rowsHeight" select="0.9 * ($height - $topMargin - $bottomMargin - $imageHeight - 1.3 * $weekdayNameHeight - ($monthName = '1') * 1.3 * $monthNameHeight)"/>
+	<xsl:variable name="rowsHeight" select="0.9 * ($bodyHeight - $imageHeight - 1.3 * $weekdayNameHeight - ($monthName = '1') * 1.3 * $monthNameHeight)"/>
 	<xsl:variable name="start" select="/year/@startingWeekday"/>
 
 	<xsl:template match="/year">
@@ -51,9 +62,9 @@
 		<fo:page-sequence master-reference="page">
 			<fo:flow flow-name="xsl-region-body">
 				<fo:block-container height="{$imageHeight}{$unit}">
-					<fo:block line-height="0">
+					<fo:block line-height="0" text-align="center">
 						<xsl:if test="$image">
-							<fo:external-graphic src="url('{$image}')" content-width="{$textWidth}{$unit}" content-height="{$imageHeight}{$unit}"/>
+							<fo:external-graphic src="url('{$image}')" content-width="{$imageWidth}{$unit}" content-height="{$imageHeight}{$unit}"/>
 						</xsl:if>
 					</fo:block>
 				</fo:block-container>
