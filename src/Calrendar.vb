@@ -4,7 +4,7 @@ Imports System.Xml.Xsl
 Public Class Calrendar
     Private programPath As String = Application.StartupPath
     Private tempPath As String = System.IO.Path.GetTempPath()
-    Private homePath As String = CStr(0)
+    Private homePath As String = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile)
 
     ''' <summary>
     ''' Shared because the shared output handler appends to it; it gathers the formatter's standard
@@ -235,9 +235,12 @@ Public Class Calrendar
         writerSettings.IndentChars = Chr(9)
         Dim writer As XmlWriter
         writer = XmlWriter.Create(outputPath, writerSettings)
-        xslt.Transform(New XPath.XPathDocument(inputPath), arguments, writer)
-        ' Closing flushes the file, which must be complete before the next stage opens it.
-        writer.Close()
+        Try
+            xslt.Transform(New XPath.XPathDocument(inputPath), arguments, writer)
+        Finally
+            ' Closing flushes the file, which must be complete before the next stage opens it.
+            writer.Close()
+        End Try
     End Sub
 
     Private Sub CreateEvents(ByVal inputPath As String, ByVal outputPath As String)
@@ -254,8 +257,11 @@ Public Class Calrendar
         xslt.Load(programPath & "\transformations\CreateEvents.xslt", settings, New XmlUrlResolver)
         Dim writer As XmlWriter
         writer = XmlWriter.Create(outputPath, writerSettings)
-        xslt.Transform(New XPath.XPathDocument(inputPath), writer)
-        writer.Close()
+        Try
+            xslt.Transform(New XPath.XPathDocument(inputPath), writer)
+        Finally
+            writer.Close()
+        End Try
     End Sub
 
     Private Sub CreateLayout(ByVal inputPath As String, ByVal outputPath As String)
@@ -272,8 +278,6 @@ Public Class Calrendar
         Dim layout As String
         layout = programPath & "\layouts\" & LayoutSelect.SelectedItem.ToString()
         xslt.Load(layout, settings, New XmlUrlResolver)
-        Dim writer As XmlWriter
-        writer = XmlWriter.Create(outputPath, writerSettings)
 
         Dim arguments = New XsltArgumentList()
         arguments.AddParam("width", "", PaperWidthSelect.Text)
@@ -386,8 +390,13 @@ Public Class Calrendar
         documentMonthNavigator = documentPhases.CreateNavigator()
         arguments.AddParam("moonPhaseImages", "", documentMonthNavigator.Select("images"))
 
-        xslt.Transform(New XPath.XPathDocument(inputPath), arguments, writer)
-        writer.Close()
+        Dim writer As XmlWriter
+        writer = XmlWriter.Create(outputPath, writerSettings)
+        Try
+            xslt.Transform(New XPath.XPathDocument(inputPath), arguments, writer)
+        Finally
+            writer.Close()
+        End Try
     End Sub
 
     Private Sub CreatePDF(ByVal inputPath As String, ByVal outputPath As String)
@@ -403,6 +412,7 @@ Public Class Calrendar
         myProcessStartInfo.WorkingDirectory = programPath & "\fop-0.95"
         AddHandler myProcess.OutputDataReceived, AddressOf RenderOutputHandler
         myProcess.StartInfo = myProcessStartInfo
+        renderOutput = ""
 
         myProcess.Start()
         ' Standard output is read asynchronously through the handler while standard error is
@@ -414,6 +424,7 @@ Public Class Calrendar
         errLine = myStreamReader.ReadToEnd()
         myProcess.WaitForExit()
         If myProcess.ExitCode <> 0 Then
+            myProcess.Close()
             ' The collected standard output and standard error both go into the message, which the
             ' render handler shows to the user.
             Throw New Exception("Apache FOP 0.95 output: " & renderOutput & vbCrLf & errLine)
@@ -457,7 +468,8 @@ Public Class Calrendar
     Private Function UrlEncode(ByVal source As String)
         If Not (source Is Nothing) And source.Length > 0 Then
             Dim u As New Uri(source)
-            Return u.AbsoluteUri
+            ' Escaped for the XML attribute that the address is written into.
+            Return Security.SecurityElement.Escape(u.AbsoluteUri)
         Else
             Return source
         End If
@@ -471,6 +483,7 @@ Public Class Calrendar
             previewImage = Image.FromFile(IO.Path.Combine(programPath, "layouts", Basename(layoutName) + ".jpg"))
             ' A layout without a matching .jpg is ignored silently and the previous preview stays.
             PreviewBox.Image = previewImage.GetThumbnailImage(PreviewBox.Width, PreviewBox.Height, Nothing, IntPtr.Zero)
+            previewImage.Dispose()
         Catch
         End Try
     End Sub

@@ -68,7 +68,7 @@ Public Class RenderTests
         Dim output = IO.Path.Combine(Folder(), "wall.fo")
         Dim form = OutputForm(output, "fo")
         Try
-            Dim image = IO.Path.Combine(IO.Path.GetTempPath(), "month image.jpg")
+            Dim image = IO.Path.Combine(IO.Path.GetTempPath(), "month & image.jpg")
             CType(FormTests.Member(form, "Month2Select"), TextBox).Text = image
             Assert.Equal("Success", Click(form, "RenderButton_Click"))
             Dim document As New Xml.XmlDocument()
