@@ -232,7 +232,7 @@ Public Class Calrendar
         Dim writerSettings As XmlWriterSettings
         writerSettings = New XmlWriterSettings()
         writerSettings.Indent = True
-        writerSettings.IndentChars = Chr(9)
+        writerSettings.IndentChars = vbTab
         Dim writer As XmlWriter
         writer = XmlWriter.Create(outputPath, writerSettings)
         Try
@@ -250,7 +250,7 @@ Public Class Calrendar
         Dim writerSettings As XmlWriterSettings
         writerSettings = New XmlWriterSettings()
         writerSettings.Indent = True
-        writerSettings.IndentChars = Chr(9)
+        writerSettings.IndentChars = vbTab
 
         Dim xslt As XslCompiledTransform
         xslt = New XslCompiledTransform()
@@ -271,7 +271,7 @@ Public Class Calrendar
         Dim writerSettings As XmlWriterSettings
         writerSettings = New XmlWriterSettings()
         writerSettings.Indent = True
-        writerSettings.IndentChars = Chr(9)
+        writerSettings.IndentChars = vbTab
 
         Dim xslt As XslCompiledTransform
         xslt = New XslCompiledTransform()
