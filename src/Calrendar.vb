@@ -441,7 +441,7 @@ Public Class Calrendar
     ''' </summary>
     Private Shared Sub RenderOutputHandler(ByVal sendingProcess As Object, ByVal outLine As DataReceivedEventArgs)
         If Not String.IsNullOrEmpty(outLine.Data) Then
-            renderOutput += outLine.Data.ToString & vbCrLf
+            renderOutput += outLine.Data & vbCrLf
         End If
     End Sub
 
